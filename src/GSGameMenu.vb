@@ -129,6 +129,7 @@ Public Class GSGameMenu
                 LocationAndSizes()
                 AddUpdateDbase.AddifNotExists()
                 Loadables()
+                checkarguments()
                 VisibleAll()
                 ' OrientIt computes the spacing that AdjustListViewSpacing sends, so the two must
                 ' stay in this order.
@@ -401,8 +402,9 @@ Public Class GSGameMenu
             If item.SubItems.Count > 0 AndAlso item.SubItems(2).Text = SelectedCategory Then
                 ' A ListViewItem can belong to only one ListView, so a clone is added. Matching is
                 ' an exact, case-sensitive comparison with SelectedCategory, whose values come
-                ' from the category button handlers.
-                SGList.Items.Add(CType(item.Clone(), ListViewItem))
+                ' from the category button handlers. Mono's Clone leaves out the ImageKey, so it is
+                ' copied over.
+                SGList.Items.Add(CType(item.Clone(), ListViewItem)).ImageKey = item.ImageKey
             End If
         Next
     End Sub
@@ -454,6 +456,7 @@ Public Class GSGameMenu
     End Sub
     Sub Selected(ByVal sender As Object)
         Call CategoryView()
+        SearchCategory = SelectedCategory
         selectedButton = sender.text
         SelectedBtn(sender)
     End Sub
@@ -568,7 +571,7 @@ Public Class GSGameMenu
         SGListAll.Visible = True
         SearchGames()
     End Sub
-    Dim SearchCategory As String = "All"
+    Dim SearchCategory As String = SelectedCategory
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
     Sub SearchGames()
         SGListAll.Items.Clear()
@@ -743,15 +746,17 @@ Public Class GSGameMenu
         Label3.Text = xWallaper
     End Sub
     Private Sub LeftBtn_Click(sender As Object, e As EventArgs) Handles LeftBtn.Click
-        ' Example with three images after RightBtn has shown index 0 (xWallaper=1): xWallaper
-        ' jumps to 3, the label shows 3, and index 2 is shown. An empty list makes the index -1.
+        ' xWallaper is the 1-based number of the image shown, as RightBtn leaves it. It steps back
+        ' one and wraps from the first image to the last. Example with three images after RightBtn
+        ' has shown index 0 (xWallaper=1): xWallaper becomes 3, the label shows 3, and index 2 is
+        ' shown.
         If xWallaper <= 1 Then
-            xWallaper = WallpapersCbx.Items.Count
+            xWallaper = WallpapersCbx.Items.Count + 1
         End If
-        Label3.Text = xWallaper
         xWallaper -= 1
-        If My.Computer.FileSystem.FileExists(RootPathAnnouncement & WallpapersCbx.Items.Item(xWallaper)) Then
-            AnnouncementPn.BackgroundImage = Image.FromFile(RootPathAnnouncement & WallpapersCbx.Items.Item(xWallaper))
+        Label3.Text = xWallaper
+        If My.Computer.FileSystem.FileExists(RootPathAnnouncement & WallpapersCbx.Items.Item(xWallaper - 1)) Then
+            AnnouncementPn.BackgroundImage = Image.FromFile(RootPathAnnouncement & WallpapersCbx.Items.Item(xWallaper - 1))
         End If
     End Sub
     Private Sub LeftBtn_MouseHover(sender As Object, e As EventArgs) Handles LeftBtn.MouseHover
@@ -1171,6 +1176,8 @@ Public Class GSGameMenu
         End If
     End Sub
     Private Sub GSGameMenu_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        ' The time that Timer1 counts down is written back, once Loadables has read it and started it.
+        If Timer1.Enabled Then Call updateStoredTimeDb()
         LogoPic.Image = Nothing
         LogoPic.Dispose()
         Application.DoEvents()

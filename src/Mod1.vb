@@ -37,15 +37,15 @@ Module Mod1
     Public dbfile As String = Nothing
     Public screenWidth As Integer = Screen.PrimaryScreen.Bounds.Width
     Public screenHeight As Integer = Screen.PrimaryScreen.Bounds.Height
-    Public ItemLocation As String = GSsrvSysPath & "\[GameCovers]\GameCovers\"
+    Public ItemLocation As String = (GSsrvSysPath & "\[GameCovers]\GameCovers\").Replace("\"c, Path.DirectorySeparatorChar)
     Public GSsrvRootPath As String = DoubleBackslash & GSserverFolder & Backslash & GSSaveMainFolder _
                       & Backslash & GSroot & protroot
     Public iconetloc As String = GSsrvRootPath & "\system\[GameCovers]\icons\"
     'LOCALIZE ROOT PATHS
     Public storedTime As Integer
-    Public RootPathTheme As String = Application.StartupPath & "\Images\GameMenu\Buttons\"
-    Public RootPathMainTheme As String = Application.StartupPath & "\Images\GameMenu\Main\"
-    Public RootPathAnnouncement As String = Application.StartupPath & "\Images\Announcement\"
+    Public RootPathTheme As String = Path.Combine(Application.StartupPath, "Images", "GameMenu", "Buttons") & Path.DirectorySeparatorChar
+    Public RootPathMainTheme As String = Path.Combine(Application.StartupPath, "Images", "GameMenu", "Main") & Path.DirectorySeparatorChar
+    Public RootPathAnnouncement As String = Path.Combine(Application.StartupPath, "Images", "Announcement") & Path.DirectorySeparatorChar
 
     'GSGAMEMENU
     Public MyLevel As Integer = 1

@@ -1,0 +1,1 @@
+CREATE TABLE Settings (SettingsID INTEGER PRIMARY KEY, Portrait BIT);
