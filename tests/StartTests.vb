@@ -40,7 +40,7 @@ Public Class StartTests
                Assert.False(menu.LogoPic.Visible)
                Assert.True(menu.showAllGamesChk.Checked)
                Assert.Equal({"Local", "Away"}, Titles(menu.SGList))
-               Assert.Equal(FormWindowState.Normal, menu.WindowState)
+               Assert.Equal(Color.DarkOrange, menu.RestoreLbl.ForeColor) ' not maximized
            End Sub)
     End Sub
 
