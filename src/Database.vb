@@ -62,9 +62,9 @@ Module Database
 
     Public Sub ConnectionClose()
         Try
-            ' The order is reader, connection, command. Any exception, including one from a reader
-            ' that was never opened, silently ends the sequence at that step.
-            CurrentReader.Close()
+            ' The order is reader, connection, command. Any exception silently ends the sequence at
+            ' that step; a reader that was never opened is skipped.
+            CurrentReader?.Close()
             STRCON.Close()
             CMD.Connection.Close()
             CMD.Dispose()
@@ -112,7 +112,7 @@ Module Database
 
     Public Sub ConnectionClose_SET()
         Try
-            DR_SET.Close()
+            DR_SET?.Close()
             STRCON_SET.Close()
         Catch ex As Exception
             MsgBox(ex.Message)

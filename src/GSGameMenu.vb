@@ -244,9 +244,9 @@ Public Class GSGameMenu
                     MaximizePortrait()
                 End If
                 ' Portrait thumbnails are 7% of the width by 17% of the height. For example,
-                ' 1920x1080 gives 134x184. ImageList rejects sides above 256, which caps this near
-                ' 1505 pixels of window height.
-                ImageList1.ImageSize = New Size(Me.Width * 0.07, Me.Height * 0.17)
+                ' 1920x1080 gives 134x184. ImageList rejects sides above 256, so each side is
+                ' capped there.
+                ImageList1.ImageSize = New Size(Math.Min(Me.Width * 0.07, 256), Math.Min(Me.Height * 0.17, 256))
             ElseIf Portrait = False Then
                 If restoreMaximize Then
                     RestoreLandscape()
@@ -254,9 +254,8 @@ Public Class GSGameMenu
                     MaximizeLandscape()
                 End If
                 ' Landscape thumbnails at 1920x1080 are 190x130 (1920*0.099=190.08 and
-                ' 1080*0.12=129.6, rounded). The 256 side limit is reached near 2585 pixels of
-                ' width.
-                ImageList1.ImageSize = New Size(Me.Width * 0.099, Me.Height * 0.12)
+                ' 1080*0.12=129.6, rounded). Each side is capped at the 256 limit.
+                ImageList1.ImageSize = New Size(Math.Min(Me.Width * 0.099, 256), Math.Min(Me.Height * 0.12, 256))
             End If
         End If
     End Sub
@@ -338,9 +337,8 @@ Public Class GSGameMenu
                         Dim lvi As ListViewItem = SGListAll.Items.Add(SaveGamesReader("GameTitle"))
                         lvi.SubItems.Add(SaveGamesReader("GameHashID"))
                         lvi.SubItems.Add(SaveGamesReader("GameCategory"))
-                        ' In icon view the extracted icon and then the thumbnail from
-                        ' RepopulateListView are both added under the same title key. Key lookup
-                        ' returns the first match, so the icon is what is shown.
+                        ' In icon view the extracted icon is added under the title key first, so
+                        ' RepopulateListView adds no thumbnail for it and the icon is what is shown.
                         lvi.ImageKey = SaveGamesReader("GameTitle")
                         lvi.Text = SaveGamesReader("GameTitle")
                     Else
@@ -368,6 +366,7 @@ Public Class GSGameMenu
             End While
             TransferItems(SGListAll, SGList)
         Catch ex As Exception
+            MsgBox("LoadSaveGameList: " & ex.Message)
         Finally
             ConnectionClose_SAV()
         End Try
@@ -376,6 +375,8 @@ Public Class GSGameMenu
 
     Sub RepopulateListView()
         Try
+            ' A title that already has a picture keeps it, so reloads and searches add none again.
+            If ImageList1.Images.ContainsKey(SaveGamesReader("GameTitle")) Then Exit Sub
             If Portrait Then        '  Portrait mode
                 If My.Computer.FileSystem.FileExists(ItemLocation & SaveGamesReader("GameTitle") & "_CP.jpg") Then 'current executing  ".exe" thumbnail
                     ImageList1.Images.Add(SaveGamesReader("GameTitle"), Image.FromFile(ItemLocation & SaveGamesReader("GameTitle") & "_CP.jpg"))
@@ -489,8 +490,8 @@ Public Class GSGameMenu
         If My.Computer.FileSystem.DirectoryExists(RootPathAnnouncement) Then
             Call LoadWallpapers()
         End If
-        ' Needs at least one .png or .jpg in the announcement folder, otherwise Items(0) throws.
-        AnnouncementPn.BackgroundImage = Image.FromFile(RootPathAnnouncement & WallpapersCbx.Items(0))
+        ' With no .png or .jpg in the announcement folder the panel keeps its background.
+        If WallpapersCbx.Items.Count > 0 Then AnnouncementPn.BackgroundImage = Image.FromFile(RootPathAnnouncement & WallpapersCbx.Items(0))
         AnnouncementPn.Visible = True
         ' Searches started from here cover every category.
         SearchCategory = "All"
@@ -511,6 +512,7 @@ Public Class GSGameMenu
     End Sub
 
     Sub Activebutton(ByVal sender As Object)
+        If sender.BackgroundImage IsNot Nothing Then sender.BackgroundImage.Dispose()
         sender.BackgroundImage = Image.FromFile(RootPathTheme + "Activebutton.png")
     End Sub
     Private activeFontColor As Color = Color.DarkOrange
@@ -523,6 +525,7 @@ Public Class GSGameMenu
     End Sub
 
     Sub InactiveBtn(ByVal sender As Object)
+        If sender.BackgroundImage IsNot Nothing Then sender.BackgroundImage.Dispose()
         sender.BackgroundImage = Image.FromFile(RootPathTheme + "InactiveBtn.png")
     End Sub
     Private inActiveFontColor As Color = Color.FromArgb(64, 64, 64)
@@ -546,12 +549,12 @@ Public Class GSGameMenu
             Exit Sub
         End If
         Try
-            ' The bare name is resolved from the working directory and search path first. If the
-            ' error text matches the English system message, it falls back to the full GsaveLight
-            ' path. The argument string is " -" followed by the game hash.
+            ' The bare name is resolved from the working directory and search path first. If that
+            ' file is not found (error 2, in any system language), it falls back to the full
+            ' GsaveLight path. The argument string is " -" followed by the game hash.
             Process.Start("GSaveLight.exe", MyArguments)
         Catch ex As Exception
-            If ex.Message = "The system cannot find the file specified" Then
+            If TypeOf ex Is System.ComponentModel.Win32Exception AndAlso CType(ex, System.ComponentModel.Win32Exception).NativeErrorCode = 2 Then
                 Process.Start(GsaveLight, MyArguments)
             Else
                 MsgBox(ex.Message)
@@ -736,6 +739,7 @@ Public Class GSGameMenu
     Private Sub RightBtn_Click(sender As Object, e As EventArgs) Handles RightBtn.Click
         ' xWallaper points at the next image to show. It wraps to 0 past the end, and Label3 shows
         ' the 1-based number of the image just shown.
+        If WallpapersCbx.Items.Count = 0 Then Exit Sub
         If xWallaper >= WallpapersCbx.Items.Count Then
             xWallaper = 0
         End If
@@ -750,6 +754,7 @@ Public Class GSGameMenu
         ' one and wraps from the first image to the last. Example with three images after RightBtn
         ' has shown index 0 (xWallaper=1): xWallaper becomes 3, the label shows 3, and index 2 is
         ' shown.
+        If WallpapersCbx.Items.Count = 0 Then Exit Sub
         If xWallaper <= 1 Then
             xWallaper = WallpapersCbx.Items.Count + 1
         End If
@@ -1046,10 +1051,12 @@ Public Class GSGameMenu
             If CurrentReader.Read Then
                 MemberLvlText = CurrentReader("AdminLvl")
             Else
+                Call ConnectionClose()
                 Exit Sub
             End If
             Call ConnectionClose()
         Catch ex As Exception
+            Call ConnectionClose()
             Exit Sub
         End Try
         ' Admin level 3 is the only level that shows the settings button.

@@ -109,9 +109,30 @@ Public Class GameListTests
     End Sub
 
     <Fact>
+    Public Sub AnnouncementWithoutPicturesShowsTheEmptyPanel()
+        Ui(Sub()
+               RootPathAnnouncement = Path.Combine(Root, "none") & "/"
+               Dim menu = Start()
+               Raise(menu.AllBtn, "OnClick")
+               Raise(menu.RightBtn, "OnClick")
+               Raise(menu.LeftBtn, "OnClick")
+               Assert.True(menu.AnnouncementPn.Visible)
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ClickShowsTheGameAndDoubleClickLaunchesIt()
         Ui(Sub()
                Dim log = Path.Combine(Here, "GSaveLight.log")
+               Dim launched = Function()
+                                  For i = 1 To 100
+                                      If File.Exists(log) Then Exit For
+                                      Pump(100)
+                                  Next
+                                  Dim line = File.ReadAllText(log).Trim()
+                                  File.Delete(log)
+                                  Return line
+                              End Function
                File.Delete(log)
                Dim menu = Start()
                menu.SGList.Items(0).Selected = True
@@ -120,11 +141,15 @@ Public Class GameListTests
                Assert.Equal("H1", menu.GameHashLbl.Text)
                Raise(menu.SGList, "OnDoubleClick")
                Assert.True(menu.IsDisposed)
-               For i = 1 To 100
-                   If File.Exists(log) Then Exit For
-                   Pump(100)
-               Next
-               Assert.Equal("-H1", File.ReadAllText(log).Trim())
+               Assert.Equal("-H1", launched())
+               ' Started from another folder, the menu finds the launcher by its full path.
+               Environment.CurrentDirectory = Root
+               menu = Start()
+               menu.SGList.Items(0).Selected = True
+               Raise(menu.SGList, "OnClick")
+               Raise(menu.SGList, "OnDoubleClick")
+               Assert.Equal("-H1", launched())
+               Assert.Empty(Boxes)
            End Sub)
     End Sub
 

@@ -55,6 +55,7 @@ Public Class StartTests
     <Fact>
     Public Sub MigrationAddsOnlyTheMissingColumns()
         Ui(Sub()
+               DR_SET = Nothing ' as a new start has it: no settings reader opened yet
                Sql("settings.mdb", "ALTER TABLE Settings ADD COLUMN IconSize NUMBER")
                Sql("settings.mdb", "ALTER TABLE Settings ADD COLUMN ShowLogo BIT")
                Sql("settings.mdb", "UPDATE Settings SET IconSize = 3, ShowLogo = 0")
@@ -62,6 +63,25 @@ Public Class StartTests
                AddifNotExists()
                Assert.Equal(1L, Value("settings.mdb", "SELECT COUNT(*) FROM Settings WHERE IconSize = 3 AND NOT ShowLogo AND IconView AND ShowPlayerInfo AND ShowAllGames AND StartAsMax"))
                Assert.Empty(Boxes)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ThumbnailsFitTheImageListOnALargeScreen()
+        Ui(Sub()
+               AddifNotExists()
+               Sql("settings.mdb", "UPDATE Settings SET StartAsMax = 0")
+               screenWidth = 3840
+               screenHeight = 2160
+               Try
+                   Dim menu = Start()
+                   Assert.Equal(New Size(231, 256), menu.ImageList1.ImageSize)
+                   Raise(menu.OrientationPn, "OnClick")
+                   Assert.Equal(New Size(256, 223), menu.ImageList1.ImageSize)
+               Finally
+                   screenWidth = Screen.PrimaryScreen.Bounds.Width
+                   screenHeight = Screen.PrimaryScreen.Bounds.Height
+               End Try
            End Sub)
     End Sub
 
