@@ -124,31 +124,23 @@ Public Class GameListTests
     Public Sub ClickShowsTheGameAndDoubleClickLaunchesIt()
         Ui(Sub()
                Dim log = Path.Combine(Here, "GSaveLight.log")
-               Dim launched = Function()
-                                  For i = 1 To 100
-                                      If File.Exists(log) Then Exit For
-                                      Pump(100)
-                                  Next
-                                  Dim line = File.ReadAllText(log).Trim()
-                                  File.Delete(log)
-                                  Return line
-                              End Function
-               File.Delete(log)
-               Dim menu = Start()
-               menu.SGList.Items(0).Selected = True
-               Raise(menu.SGList, "OnClick")
-               Assert.Equal("Local", menu.GameTitleLbl.Text)
-               Assert.Equal("H1", menu.GameHashLbl.Text)
-               Raise(menu.SGList, "OnDoubleClick")
-               Assert.True(menu.IsDisposed)
-               Assert.Equal("-H1", launched())
                ' Started from another folder, the menu finds the launcher by its full path.
-               Environment.CurrentDirectory = Root
-               menu = Start()
-               menu.SGList.Items(0).Selected = True
-               Raise(menu.SGList, "OnClick")
-               Raise(menu.SGList, "OnDoubleClick")
-               Assert.Equal("-H1", launched())
+               For Each folder In {Here, Root}
+                   File.Delete(log)
+                   Environment.CurrentDirectory = folder
+                   Dim menu = Start()
+                   menu.SGList.Items(0).Selected = True
+                   Raise(menu.SGList, "OnClick")
+                   Assert.Equal("Local", menu.GameTitleLbl.Text)
+                   Assert.Equal("H1", menu.GameHashLbl.Text)
+                   Raise(menu.SGList, "OnDoubleClick")
+                   Assert.True(menu.IsDisposed)
+                   For i = 1 To 100
+                       If File.Exists(log) Then Exit For
+                       Pump(100)
+                   Next
+                   Assert.Equal("-H1", File.ReadAllText(log).Trim())
+               Next
                Assert.Empty(Boxes)
            End Sub)
     End Sub
