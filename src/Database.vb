@@ -145,7 +145,7 @@ Module Database
     End Sub
 
     Public Sub ConnectTimeStorage()
-        Dim firsrtattempt As Boolean = False
+        Dim firstattempt As Boolean = False
         ' FileExists is false for a folder, so this runs on every call. CreateDirectory does
         ' nothing when the folder already exists.
         If Not My.Computer.FileSystem.FileExists(GSsrvDbPath & "\Time") Then
@@ -160,7 +160,7 @@ TryAgain:
                 STRCON_Time = New OleDbConnection(dbprov + GSsrvDbPath & "\Time\" & userAccount & ".dbf;" + JetConnectionOptions + DatabasePassword + "'")
                 STRCON_Time.Open()
             Else
-                If firsrtattempt = False Then
+                If firstattempt = False Then
                     ' On first use for this user, copy the time.dbf template, wait a second for
                     ' the share, then retry the open. CopyFile throws if the template is missing,
                     ' and the Catch below reports it.
@@ -231,7 +231,7 @@ TryAgain:
     End Sub
 
     Public Sub ConnectClientPC()
-        Dim firsrtattempt As Boolean = False
+        Dim firstattempt As Boolean = False
         If Not My.Computer.FileSystem.FileExists(GSsrvDbPath & "\Time") Then
             My.Computer.FileSystem.CreateDirectory(GSsrvDbPath & "\Time")
         End If
@@ -244,7 +244,7 @@ TryAgain:
                 STRCON_CLIENT = New OleDbConnection(dbprov + GSsrvDbPath & "\Time\Clients.dbf;" + JetConnectionOptions + DatabasePassword + "'")
                 STRCON_CLIENT.Open()
             Else
-                If firsrtattempt = False Then
+                If firstattempt = False Then
                     My.Computer.FileSystem.CopyFile(GSsrvDbPath & "\Clients.mdb",
                                GSsrvDbPath & "\Time\Clients.dbf")
                     Thread.Sleep(1000)

@@ -16,7 +16,7 @@ Public Class GSGameMenu
     Private GIFDimension As FrameDimension
     Private restoreMaximize As Boolean = False
     Private connectionTries As Integer = 1
-    Dim x As Double = 1
+    Dim fadeOpacity As Double = 1
     Dim iconSpacingX As Integer
     Dim iconSpacingY As Integer
     Private Function IsVerticalScrollBarVisible(ByVal listView As ListView) As Boolean
@@ -156,9 +156,9 @@ Public Class GSGameMenu
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         ' With a 15 ms interval, opacity goes 0, then 0.57, then 1. The fade ends on the second
         ' tick, and the scrollbar covers are rechecked once the form is visible.
-        Me.Opacity = x
-        x += 0.57
-        If x >= 0.8 Then
+        Me.Opacity = fadeOpacity
+        fadeOpacity += 0.57
+        If fadeOpacity >= 0.8 Then
             Call CheckScrollBars()
             Me.Opacity = 1
             Me.Timer2.Stop()
@@ -506,7 +506,7 @@ Public Class GSGameMenu
         GameTitleLbl.Text = SGList.SelectedItems(0).SubItems(0).Text
         GameHashLbl.Text = SGList.SelectedItems(0).SubItems(1).Text
     End Sub
-    Private Sub SGListAllt_Click(sender As Object, e As EventArgs) Handles SGListAll.Click
+    Private Sub SGListAll_Click(sender As Object, e As EventArgs) Handles SGListAll.Click
         GameTitleLbl.Text = SGListAll.SelectedItems(0).SubItems(0).Text
         GameHashLbl.Text = SGListAll.SelectedItems(0).SubItems(1).Text
     End Sub
@@ -655,7 +655,7 @@ Public Class GSGameMenu
             While DR_SET.Read
                 Portrait = DR_SET("Portrait")
                 iconView = DR_SET("iconView")
-                ' This fires ShowPlayerInfChk_CheckedChanged. It does nothing at load because
+                ' This fires ShowPlayerInfoChk_CheckedChanged. It does nothing at load because
                 ' iniSPS is still False.
                 ShowPlayerInfoChk.Checked = DR_SET("ShowPlayerInfo")
                 ShowLogoChk.Checked = DR_SET("ShowLogo")
@@ -776,7 +776,7 @@ Public Class GSGameMenu
         Me.RightBtn.ForeColor = Color.Gold
         Me.RightBtn.BackColor = Color.FromArgb((50), (0), (0), (0))
     End Sub
-    Private Sub Label5_MouseLeave(sender As Object, e As EventArgs) Handles RightBtn.MouseLeave
+    Private Sub RightBtn_MouseLeave(sender As Object, e As EventArgs) Handles RightBtn.MouseLeave
         Me.RightBtn.ForeColor = Color.DarkOrange
         Me.RightBtn.BackColor = Color.FromArgb((25), (25), (25), (25))
     End Sub
@@ -786,7 +786,7 @@ Public Class GSGameMenu
     Sub WindowStateRestore()   'maximize and Restore window
         ' Every state change fades the form in again. Timer2 restarts from opacity 0.
         Me.Opacity = 0
-        x = 0
+        fadeOpacity = 0
         Me.Timer2.Start()
         If restoreMaximize = False Then
             Me.WindowState = FormWindowState.Normal
@@ -1076,7 +1076,7 @@ Public Class GSGameMenu
     Private Sub CloseSettingsPan_Click(sender As Object, e As EventArgs) Handles CloseSettingsPan.Click
         SettingsPan.Visible = False
     End Sub
-    Private Sub ShowPlayerInfChk_CheckedChanged(sender As Object, e As EventArgs) Handles ShowPlayerInfoChk.CheckedChanged
+    Private Sub ShowPlayerInfoChk_CheckedChanged(sender As Object, e As EventArgs) Handles ShowPlayerInfoChk.CheckedChanged
         ' iniSPS becomes True only once ShowTimerPlayerInfo has run, so earlier checkbox changes
         ' do not relayout.
         If iniSPS = True Then
