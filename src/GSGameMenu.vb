@@ -73,8 +73,6 @@ Public Class GSGameMenu
         LogoPic.SizeMode = PictureBoxSizeMode.Zoom
         ImageAnimator.Animate(GIFImage, AddressOf OnFrameChanged)
     End Sub
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
     Private Sub OnFrameChanged(ByVal sender As Object, ByVal e As EventArgs)
         Try
             ' ImageAnimator raises frame changes on a worker thread, so the repaint is marshalled
@@ -89,8 +87,6 @@ Public Class GSGameMenu
             MsgBox(ex.Message)
         End Try
     End Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
     Private Sub RefreshImage()
         ImageAnimator.UpdateFrames()
         LogoPic.Invalidate()
@@ -164,7 +160,6 @@ Public Class GSGameMenu
             Me.Timer2.Stop()
         End If
     End Sub
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
     Sub Loadables()
         PCnameLbl.Text = compname
         Call CheckClients()
@@ -181,7 +176,6 @@ Public Class GSGameMenu
         End If
         Call ConnectPlayerPointSystemDbase()
     End Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
     Sub ConnectPlayerPointSystemDbase()
         Try
             Call ConnectAccounts()
@@ -211,7 +205,6 @@ Public Class GSGameMenu
         ' Runs only after the points read did not throw.
         Call CheckCred(userAccount)
     End Sub
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
     Sub OrientIt()
         If iconView = True Then ' Check if in Icon View Mode (portrait or Landscape)
             ' Windows up to 1044 wide get 24px icons and a 7pt font whatever iconSize says. An
@@ -259,7 +252,6 @@ Public Class GSGameMenu
             End If
         End If
     End Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
     Sub RestoreLandscape()
         ' These spacing helpers act only in thumbnail mode, so toggling the window state keeps the
         ' icon-view spacing that OrientIt chose.
@@ -541,7 +533,6 @@ Public Class GSGameMenu
         Call RunGame()
     End Sub
     Dim MyArguments As String
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
     Sub RunGame()
         MyArguments = " -" & GameHashLbl.Text
         If Not My.Computer.FileSystem.FileExists(GsaveLight) Then
@@ -566,7 +557,6 @@ Public Class GSGameMenu
             Me.Close()
         End Try
     End Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
     Private Sub SearchBoxTx_TextChanged(sender As Object, e As EventArgs) Handles SearchBoxTx.TextChanged
         ' Refills SGList for the current category, then shows SGListAll on top of it to hold the
         ' search results.
@@ -575,7 +565,6 @@ Public Class GSGameMenu
         SearchGames()
     End Sub
     Dim SearchCategory As String = SelectedCategory
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
     Sub SearchGames()
         SGListAll.Items.Clear()
         Try
@@ -614,7 +603,6 @@ Public Class GSGameMenu
             Call ConnectionClose_SAV()
         End Try
     End Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
 
     Private Sub IconSize1RDbtn_CheckedChanged(sender As Object, e As EventArgs) Handles IconSize1RDbtn.CheckedChanged
         iconSize = 1
@@ -646,7 +634,6 @@ Public Class GSGameMenu
     Sub IconThumbnails()
         OrientIt()
     End Sub
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
     Sub CoverOrientation()
         Try
             Call Connectsetting_SET()
@@ -681,7 +668,6 @@ Public Class GSGameMenu
             Call ConnectionClose_SET()
         End Try
     End Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
     Sub ChangeSettings()
         Try
             Call Connectsetting_SET()
@@ -716,7 +702,6 @@ Public Class GSGameMenu
             TotPointsLbl.Text = ""
         End If
     End Sub
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
     Sub LoadWallpapers()
         WallpapersCbx.Items.Clear() 'Clears the combobox
         Dim itm As String
@@ -735,7 +720,6 @@ Public Class GSGameMenu
             End If
         Next
     End Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
     Private Sub RightBtn_Click(sender As Object, e As EventArgs) Handles RightBtn.Click
         ' xWallaper points at the next image to show. It wraps to 0 past the end, and Label3 shows
         ' the 1-based number of the image just shown.
@@ -834,9 +818,7 @@ Public Class GSGameMenu
         RestoreLbl.Location = New Point(Me.Width - CloseLbl.Width - RestoreLbl.Width, 0)
         MinimizeLbl.Location = New Point((Me.Width - CloseLbl.Width - RestoreLbl.Width - MinimizeLbl.Width), -5)
         ScrollbarsSizes()
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
         SGList.Location = New Point(CoverVSCbarPn.Width + (Me.Width * 0.1903), Me.Height * 0.305)   'icon list location
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
         SGList.Width = Me.Width * 0.607                                                             'icon list width and height
         SGList.Height = Me.Height * 0.65
         SGListAll.Location = SGList.Location
@@ -1038,8 +1020,6 @@ Public Class GSGameMenu
     Private Sub SGList_ItemMouseHover(sender As Object, e As ListViewItemMouseHoverEventArgs) Handles SGList.ItemMouseHover
         dingsound()
     End Sub
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
     Sub CheckCred(username As String)
         Try
             Call Connectdbase()
@@ -1066,8 +1046,6 @@ Public Class GSGameMenu
             SettingsBtn.Visible = False
         End If
     End Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
     Private MemberLvlText As Integer = 0
     Private Sub Settings_Click(sender As Object, e As EventArgs) Handles SettingsBtn.Click
         SettingsPan.Visible = True
@@ -1243,7 +1221,6 @@ Public Class GSGameMenu
             MessageBox.Show("Error: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
     Sub checkarguments()
         Dim args(1) As String
         Dim targs As String = "-"
@@ -1269,7 +1246,6 @@ Public Class GSGameMenu
         Catch ex As Exception
         End Try
     End Sub
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
     Sub LoadFile(filename As String)
         Try
             ' Every "-" is removed, including any inside the fields.
