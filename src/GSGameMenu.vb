@@ -705,17 +705,14 @@ Public Class GSGameMenu
     Sub LoadWallpapers()
         WallpapersCbx.Items.Clear() 'Clears the combobox
         Dim itm As String
-        Dim fil As String
         Dim itmext As String
         For Each file As String In System.IO.Directory.GetFiles(RootPathAnnouncement)   'Runs in every file in the list of files in the directory
-            itm = file.ToString
-            itm = itm.Replace(RootPathAnnouncement, "")
-            fil = itm
-            Dim extensiontype As New FileInfo(fil)
+            itm = file.Replace(RootPathAnnouncement, "")
+            Dim extensiontype As New FileInfo(itm)
             itmext = extensiontype.Extension
             ' The extension test is case-sensitive, so .PNG or .JPG files are skipped. Entries are
             ' stored relative to RootPathAnnouncement.
-            If itmext = ".png" Or itmext = ".jpg" = True Then
+            If itmext = ".png" Or itmext = ".jpg" Then
                 WallpapersCbx.Items.Add(itm)  'Adds the item to the combobox
             End If
         Next
@@ -750,19 +747,19 @@ Public Class GSGameMenu
     End Sub
     Private Sub LeftBtn_MouseHover(sender As Object, e As EventArgs) Handles LeftBtn.MouseHover
         Me.LeftBtn.ForeColor = Color.Gold
-        Me.LeftBtn.BackColor = Color.FromArgb((50), (0), (0), (0))
+        Me.LeftBtn.BackColor = Color.FromArgb(50, 0, 0, 0)
     End Sub
     Private Sub LeftBtn_MouseLeave(sender As Object, e As EventArgs) Handles LeftBtn.MouseLeave
         Me.LeftBtn.ForeColor = Color.DarkOrange
-        Me.LeftBtn.BackColor = Color.FromArgb((25), (25), (25), (25))
+        Me.LeftBtn.BackColor = Color.FromArgb(25, 25, 25, 25)
     End Sub
     Private Sub RightBtn_MouseHover(sender As Object, e As EventArgs) Handles RightBtn.MouseHover
         Me.RightBtn.ForeColor = Color.Gold
-        Me.RightBtn.BackColor = Color.FromArgb((50), (0), (0), (0))
+        Me.RightBtn.BackColor = Color.FromArgb(50, 0, 0, 0)
     End Sub
     Private Sub RightBtn_MouseLeave(sender As Object, e As EventArgs) Handles RightBtn.MouseLeave
         Me.RightBtn.ForeColor = Color.DarkOrange
-        Me.RightBtn.BackColor = Color.FromArgb((25), (25), (25), (25))
+        Me.RightBtn.BackColor = Color.FromArgb(25, 25, 25, 25)
     End Sub
     Private Sub RestoreLbl_Click(sender As Object, e As EventArgs) Handles RestoreLbl.Click
         Call WindowStateRestore()
@@ -1123,12 +1120,12 @@ Public Class GSGameMenu
 
     Private Sub CloseLbl_MouseHover(sender As Object, e As EventArgs) Handles CloseLbl.MouseHover
         CloseLbl.ForeColor = Color.Gold
-        CloseLbl.BackColor = Color.FromArgb((50), (0), (0), (0))
+        CloseLbl.BackColor = Color.FromArgb(50, 0, 0, 0)
     End Sub
 
     Private Sub CloseLbl_MouseLeave(sender As Object, e As EventArgs) Handles CloseLbl.MouseLeave
         CloseLbl.ForeColor = Color.DarkOrange
-        CloseLbl.BackColor = Color.FromArgb((25), (25), (25), (25))
+        CloseLbl.BackColor = Color.FromArgb(25, 25, 25, 25)
     End Sub
 
     Private Sub SaveSettingsBtn_Click(sender As Object, e As EventArgs) Handles SaveSettingsBtn.Click
@@ -1222,7 +1219,6 @@ Public Class GSGameMenu
         End Try
     End Sub
     Sub checkarguments()
-        Dim args(1) As String
         Dim targs As String = "-"
         Dim largs As String = ""
         Dim quickrun As Boolean
@@ -1232,7 +1228,6 @@ Public Class GSGameMenu
                     largs = arg.Remove(0, targs.Length)
                 End If
             Next
-            args = Environment.GetCommandLineArgs
             ' Expects an argument "-a;b;c" with points, hash and quick-run flag as the last three
             ' fields. Fewer fields, or a flag that does not convert to Boolean, throws and is
             ' swallowed.
@@ -1254,9 +1249,6 @@ Public Class GSGameMenu
             Dim quickrun As String = separateargs(separateargs.Length - 1)
             Dim gamehash As String = separateargs(separateargs.Length - 2)
             Dim pointsback As String = separateargs(separateargs.Length - 3)
-            quickrun = separateargs(separateargs.Length - 1)
-            gamehash = separateargs(separateargs.Length - 2)
-            pointsback = separateargs(separateargs.Length - 3)
             ' The string converts to Boolean, so "True", "False" or a number work. Other text
             ' throws and is reported.
             If quickrun = True Then
