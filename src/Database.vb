@@ -3,15 +3,6 @@ Imports System.IO
 Imports System.Threading
 
 Module Database
-    ''' <summary>
-    ''' This is the same path as Mod1.GSsrvDbPath; inside this module the unqualified name resolves
-    ''' to this field. Example: IPSetting "srv1" and MainFolder "GSave" give "\\srv1\GSave\root",
-    ''' then protroot with no separator, then "\Dbase".
-    ''' </summary>
-    Public GSsrvDbPath As String = DoubleBackslash & GSserverFolder & Backslash & GSSaveMainFolder _
-                      & Backslash & GSroot & protroot & "\Dbase"
-    Public GSsrvSysPath As String = DoubleBackslash & GSserverFolder & Backslash & GSSaveMainFolder _
-                    & Backslash & GSroot & protroot & "\system"
     Public STRCON As New OleDbConnection
     Public CMD As New OleDbCommand
     Public CurrentReader As OleDbDataReader

@@ -22,6 +22,10 @@ Module Mod1
     Public Backslash As String = "\"
     Public DoubleBackslash As String = "\\"
     Public GsaveLight As String = Path.Combine(Application.StartupPath, "GsaveLight.exe")
+    ''' <summary>
+    ''' Example: IPSetting "srv1" and MainFolder "GSave" give "\\srv1\GSave\root", then protroot
+    ''' with no separator, then "\Dbase".
+    ''' </summary>
     Public GSsrvDbPath As String = DoubleBackslash & GSserverFolder & Backslash & GSSaveMainFolder _
                       & Backslash & GSroot & protroot & "\Dbase"
     Public GSsrvSysPath As String = DoubleBackslash & GSserverFolder & Backslash & GSSaveMainFolder _

@@ -88,7 +88,7 @@ Module Menu
             Here & "/", Here & "/", Here & "/")
         Mod1.GSserverFolder = CStr(GetType(Mod1).GetMethod("ReadSetting", BindingFlags.NonPublic Or BindingFlags.Static).
                                    Invoke(Nothing, {Path.Combine(Here, "GsaveLight.exe.config"), "IPSetting"}))
-        Database.GSsrvDbPath = Path.Combine(Root, "Dbase")
+        Mod1.GSsrvDbPath = Path.Combine(Root, "Dbase")
         ItemLocation = Root & "/"
         RootPathMainTheme = Path.Combine(Root, "Main") & "/"
         RootPathTheme = Path.Combine(Here, "Images", "GameMenu", "Buttons") & "/"
