@@ -320,7 +320,7 @@ Public Class GSGameMenu
                 ' a path separator. Only games whose executable exists on this PC pass this test.
                 If My.Computer.FileSystem.FileExists(SaveGamesReader("GameDirectory") & SaveGamesReader("GameApp")) Then             ' check if game exist inside client
                     If iconView = True Then ' add image icon view thumbnails in SGlist if not dont add images to the SGlist
-                        Dim Iconforview As Icon = Icon.ExtractAssociatedIcon(SaveGamesReader("GameDirectory") & SaveGamesReader("GameApp"))
+                        Dim Iconforview As Icon = If(ImageList1.Images.ContainsKey(SaveGamesReader("GameTitle")), Nothing, Icon.ExtractAssociatedIcon(SaveGamesReader("GameDirectory") & SaveGamesReader("GameApp")))
                         If Not (Iconforview Is Nothing) Then
                             ImageList1.Images.Add(SaveGamesReader("GameTitle"), Iconforview)
                         End If
@@ -409,7 +409,8 @@ Public Class GSGameMenu
         GameIconsFramePn.Visible = False
         SearchBoxTx.Clear()
         SGListAll.Visible = False
-        Call TransferItems(SGListAll, SGList)
+        ' A search leaves only its results in SGListAll, so the list is built again as at start.
+        Call LoadSaveGameList()
         SGList.Visible = True
         SearchBoxTx.Visible = True
         SearchBarPn.Visible = True

@@ -59,6 +59,9 @@ Public Class GameListTests
                Assert.Equal(Color.DarkOrange, menu.OfflineGamesBtn.ForeColor)
                Raise(menu.OfflineGamesBtn, "OnClick")
                Assert.Equal({"Local"}, Titles(menu.SGList))
+               menu.SearchBoxTx.Text = "l"
+               Raise(menu.OnlineGamesBtn, "OnClick")
+               Assert.Equal({"Online"}, Titles(menu.SGList))
            End Sub)
     End Sub
 
